@@ -30,6 +30,8 @@ Public Class UCCNCplugin
     End Function
 
     Public Sub Configure_event()
+        Dim MyConfig As New ConfigForm(Me)
+        MyConfig.ShowDialog()
     End Sub
 
     Public Sub Startup_event()

@@ -812,10 +812,13 @@ Friend Class cEval
 #End Region
 
 #Region "Inspection fuctions"
-    Public ReadOnly Property Result() As Double?
+    Public Property Result() As Double?
         Get
             Return dResult
         End Get
+        Set(ByVal value As Double?)
+            dResult = value
+        End Set
     End Property
 
     Public ReadOnly Property Completed() As Boolean
