@@ -5,7 +5,7 @@
 ''' </summary>
 Module Host
     Sub Main(ByVal args() As String)
-        If args.Length = 0 Or (args.Length = 1 And Not args(0) = "configure") Then
+        If args.Length = 0 OrElse (args.Length = 1 AndAlso Not args(0) = "configure") Then
             Console.WriteLine("Usage: Host.exe FIELD TEXT [X Y Z A B C] | Host.exe configure")
             Exit Sub
         End If

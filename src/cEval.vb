@@ -535,8 +535,9 @@ Friend Class cEval
                             Leptet()
                             bIsless = False
                             ' In degree mode the argument is scaled by π/180, e.g. SIN[90]
-                            ' receives 1.5708 (π/2).
-                            If bDegrees Then dP1 = dP1 * (Math.PI / 180)
+                            ' receives 1.5708 (π/2); ACOS, ASIN and ATAN (ids up to atan) take
+                            ' their ratio unscaled and their result is converted to degrees.
+                            If bDegrees AndAlso FN > FunctionId.atan Then dP1 = dP1 * (Math.PI / 180)
                         Else
                             Throw New cEvalException(eEvalError.ParentExpected)
                         End If
@@ -563,11 +564,11 @@ Friend Class cEval
                     Case FunctionId.abs
                         dResult = Math.Abs(dP1)
                     Case FunctionId.acos
-                        dResult = Math.Acos(dP1)
+                        dResult = Math.Acos(dP1) * CDbl(IIf(bDegrees, 180 / Math.PI, 1))
                     Case FunctionId.asin
-                        dResult = Math.Asin(dP1)
+                        dResult = Math.Asin(dP1) * CDbl(IIf(bDegrees, 180 / Math.PI, 1))
                     Case FunctionId.atan
-                        dResult = Math.Atan(dP1)
+                        dResult = Math.Atan(dP1) * CDbl(IIf(bDegrees, 180 / Math.PI, 1))
                     Case FunctionId.cosh
                         dResult = Math.Cosh(dP1)
                     Case FunctionId.exp
