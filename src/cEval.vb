@@ -534,10 +534,11 @@ Friend Class cEval
                         If cAChr = "]" Then
                             Leptet()
                             bIsless = False
-                            ' In degree mode the argument is scaled by π/180, e.g. SIN[90]
-                            ' receives 1.5708 (π/2); ACOS, ASIN and ATAN (ids up to atan) take
-                            ' their ratio unscaled and their result is converted to degrees.
-                            If bDegrees AndAlso FN > FunctionId.atan Then dP1 = dP1 * (Math.PI / 180)
+                            ' In degree mode the argument of SIN and TAN is scaled by π/180, e.g.
+                            ' SIN[90] receives 1.5708 (π/2); ACOS, ASIN and ATAN take their ratio
+                            ' unscaled and their result is converted to degrees. The hyperbolic
+                            ' functions take their argument unscaled.
+                            If bDegrees AndAlso (FN = FunctionId.sin OrElse FN = FunctionId.tan) Then dP1 = dP1 * (Math.PI / 180)
                         Else
                             Throw New cEvalException(eEvalError.ParentExpected)
                         End If
@@ -719,7 +720,6 @@ Friend Class cEval
                 If (i >= 0 And i <= iMemMax) Then
                     Return i
                 Else
-                    i = iMemUndef
                     Throw New cEvalException(eEvalError.IndexOutOfRange, i)
                 End If
             Else

@@ -73,7 +73,7 @@ Public Class EvalTests
     <Fact>
     Public Sub AngleFunctionsTakeDegreesAndRndRoundsHalfToEven()
         AssertValues({("SIN[30]", 0.5), ("TAN[45]", 1), ("RND[2.5;0]", 2), ("RND[3.5;0]", 4), ("RND[1.23456;1.6]", 1.23),
-                      ("ACOS[0.5]", 60), ("ASIN[1]", 90), ("ATAN[1]", 45)})
+                      ("ACOS[0.5]", 60), ("ASIN[1]", 90), ("ATAN[1]", 45), ("COSH[1]", Math.Round(Math.Cosh(1), 9))})
         Dim Radians As New cEval(Nothing) With {.Degrees = False}
         Radians.Evaluate("SIN[PI/2]")
         Assert.Equal(1.0, Radians.Result.Value, 9)
