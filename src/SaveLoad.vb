@@ -23,7 +23,7 @@ Friend Class SaveLoad
         ' The default is the current location, so with no saved entry the parsed point equals
         ' where the form already is.
         Dim SavedPos As String = PluginForm.MyIni.GetKeyValue("OSK", "SaveLoadWindowPos", Location.X.ToString + "," + Location.Y.ToString)
-        Dim sp As String() = SavedPos.Split(CChar(","))
+        Dim sp As String() = SavedPos.Split(","c)
         Dim p As New Point(Convert.ToInt32(sp(0)), Convert.ToInt32(sp(1)))
         ' The saved position is used only if its top-left corner lies inside the primary screen's
         ' working area. Otherwise the form stays at its start position.
@@ -61,23 +61,22 @@ Friend Class SaveLoad
     ''' shows "3: X10".
     ''' </summary>
     Private Function GetButtonText(ByVal sorsz As Integer) As String
-        Dim purge As String = sorsz.ToString
-        Dim rv As String = ""
-        rv = PluginForm.MyIni.GetKeyValue("SavedExpressions", "Expression" & (sorsz - 1).ToString, "")
-        If rv <> "" Then purge += ": " + rv
-        Return purge
+        Dim ButtonText As String = sorsz.ToString
+        Dim Expression As String = PluginForm.MyIni.GetKeyValue("SavedExpressions", "Expression" & (sorsz - 1).ToString, "")
+        If Expression <> "" Then ButtonText += ": " + Expression
+        Return ButtonText
     End Function
 
     ''' <summary>
     ''' An empty string marks a free slot. Clear and Load ignore clicks on free slots.
     ''' </summary>
     Private Sub Process(ByVal sorsz As Integer)
-        Dim purge As String = PluginForm.MyIni.GetKeyValue("SavedExpressions", "Expression" & (sorsz - 1).ToString, "")
+        Dim Expression As String = PluginForm.MyIni.GetKeyValue("SavedExpressions", "Expression" & (sorsz - 1).ToString, "")
         Select Case FuncForm.SLCMode
             ' Clear
             Case Functions.SaveLoadClearMode.Clear
-                If purge <> "" Then
-                    If MessageBox.Show("Clear expression" & ControlChars.CrLf & ControlChars.CrLf & purge & ControlChars.CrLf & ControlChars.CrLf + "from memory " + sorsz.ToString + "?", "Clear expression", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
+                If Expression <> "" Then
+                    If MessageBox.Show("Clear expression" & ControlChars.CrLf & ControlChars.CrLf & Expression & ControlChars.CrLf & ControlChars.CrLf + "from memory " + sorsz.ToString + "?", "Clear expression", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                         PluginForm.MyIni.SetKeyValue("SavedExpressions", "Expression" & (sorsz - 1).ToString, "")
                         ' Refreshes the buttons so the cleared slot shows only its number. The
                         ' form stays open for further clears.
@@ -86,8 +85,8 @@ Friend Class SaveLoad
                 End If
                 ' Load
             Case Functions.SaveLoadClearMode.Load
-                If purge <> "" Then
-                    MainForm.InputText = purge
+                If Expression <> "" Then
+                    MainForm.InputText = Expression
                     ' Closes the Functions form as well as this one once the text has been handed
                     ' over.
                     FuncForm.Close()
@@ -96,13 +95,13 @@ Friend Class SaveLoad
             ' Save
             Case Functions.SaveLoadClearMode.Save
                 ' A free slot is written without asking, while an occupied one needs confirmation.
-                If purge = "" Then
+                If Expression = "" Then
                     PluginForm.MyIni.SetKeyValue("SavedExpressions", "Expression" & (sorsz - 1).ToString, MainForm.InputText)
                     FuncForm.Close()
                     Close()
                 Else
                     ' Answering No leaves this form open so another slot can be chosen.
-                    If MessageBox.Show("Overwrite expression" & ControlChars.CrLf & ControlChars.CrLf & purge & ControlChars.CrLf & ControlChars.CrLf + "with" & ControlChars.CrLf & ControlChars.CrLf & MainForm.InputText & ControlChars.CrLf & ControlChars.CrLf + "in memory " + sorsz.ToString + "?", "Overwrite memory", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
+                    If MessageBox.Show("Overwrite expression" & ControlChars.CrLf & ControlChars.CrLf & Expression & ControlChars.CrLf & ControlChars.CrLf + "with" & ControlChars.CrLf & ControlChars.CrLf & MainForm.InputText & ControlChars.CrLf & ControlChars.CrLf + "in memory " + sorsz.ToString + "?", "Overwrite memory", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                         PluginForm.MyIni.SetKeyValue("SavedExpressions", "Expression" & (sorsz - 1).ToString, MainForm.InputText)
                         FuncForm.Close()
                         Close()
