@@ -376,7 +376,7 @@ Friend Class Functions
     ''' This lets the window be dragged by any empty client area, not only by the title bar.
     ''' </summary>
     Public Sub MoveForm_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
-        ' Make sure the mouse ID the left button.
+        ' Make sure the mouse button is the left button.
         If e.Button = MouseButtons.Left Then
             MoveForm = True
             Me.Cursor = Cursors.NoMove2D
@@ -394,7 +394,7 @@ Friend Class Functions
         End If
     End Sub
     Public Sub MoveForm_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
-        ' Make sure the mouse ID the left button.
+        ' Make sure the mouse button is the left button.
         If e.Button = MouseButtons.Left Then
             ' Only the left button ends the drag, matching the button that starts it.
             MoveForm = False

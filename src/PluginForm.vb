@@ -79,9 +79,9 @@ Friend Class PluginForm
             ' tall, a 1020 px area gives 1.5, or 2.0 if UltraLarge. Between 765 and 1019 px it
             ' gives 1.25, or 1.5. A smaller area keeps 1.
             If Me.Height * 2 <= myHeight Then
-                ResizeMultiplier = CDbl(IIf(UltraLarge, 2.0, 1.5))
+                ResizeMultiplier = If(UltraLarge, 2.0, 1.5)
             ElseIf Me.Height * 1.5 <= myHeight Then
-                ResizeMultiplier = CDbl(IIf(UltraLarge, 1.5, 1.25))
+                ResizeMultiplier = If(UltraLarge, 1.5, 1.25)
             End If
             If ResizeMultiplier > 1 Then ResizeForm(Me, ResizeMultiplier)
             Resized = True
@@ -386,7 +386,7 @@ Friend Class PluginForm
     Friend Function UF_LED(ByRef Params() As Double) As Double
         Try
             ' LED state is returned as 1 or 0 so it can be used in arithmetic.
-            Return CDbl(IIf(UC.GetLED(CInt(Params(1))), 1.0, 0.0))
+            Return If(UC.GetLED(CInt(Params(1))), 1.0, 0.0)
         Catch exc As Exception
             Return 0
         End Try
@@ -578,7 +578,7 @@ Friend Class PluginForm
         If MoveForm Then
             ' The form moves by how far the pointer has moved from where the drag began, so the
             ' grabbed point stays under the cursor.
-            Me.Location = Location + CType(e.Location - CType(MoveForm_MousePosition, Drawing.Size), Drawing.Size)
+            Me.Location = Location + (e.Location - MoveForm_MousePosition)
         End If
     End Sub
 
@@ -598,7 +598,7 @@ Friend Class PluginForm
                     myform.ClientSize.Height * multi)
         Dim i As Control
         For Each i In myform.Controls
-            i.Location = New Size(i.Location.X * multi, i.Location.Y * multi)
+            i.Location = New Point(i.Location.X * multi, i.Location.Y * multi)
             i.Size = New Size(i.Size.Width * multi, i.Size.Height * multi)
             i.Font = New Font(i.Font.Name, CSng(i.Font.Size * multi), i.Font.Style, i.Font.Unit)
         Next

@@ -216,7 +216,7 @@ Friend Class cEval
         Dim fn As FunctionId = GetFunctionEval(Name)
         If fn = FunctionId.UnDef Then Return eFNType.UnDef
         ' PI and E count as Internal.
-        Return CType(IIf(GetFunctionEval(Name) < FunctionId.UserDef, eFNType.Internal, eFNType.UserDef), eFNType)
+        Return If(fn < FunctionId.UserDef, eFNType.Internal, eFNType.UserDef)
     End Function
 
 #End Region
@@ -329,7 +329,6 @@ Friend Class cEval
     End Class
 
     Private Function SorFeld() As Boolean
-        Dim bResult As Boolean
         Dim iEQpos As Integer
         Dim ipOut As Integer = iMemUndef
         ' Any '=' anywhere in the text, including one inside a round-bracket comment, selects the
@@ -565,11 +564,11 @@ Friend Class cEval
                     Case FunctionId.abs
                         dResult = Math.Abs(dP1)
                     Case FunctionId.acos
-                        dResult = Math.Acos(dP1) * CDbl(IIf(bDegrees, 180 / Math.PI, 1))
+                        dResult = Math.Acos(dP1) * If(bDegrees, 180 / Math.PI, 1)
                     Case FunctionId.asin
-                        dResult = Math.Asin(dP1) * CDbl(IIf(bDegrees, 180 / Math.PI, 1))
+                        dResult = Math.Asin(dP1) * If(bDegrees, 180 / Math.PI, 1)
                     Case FunctionId.atan
-                        dResult = Math.Atan(dP1) * CDbl(IIf(bDegrees, 180 / Math.PI, 1))
+                        dResult = Math.Atan(dP1) * If(bDegrees, 180 / Math.PI, 1)
                     Case FunctionId.cosh
                         dResult = Math.Cosh(dP1)
                     Case FunctionId.exp
@@ -661,7 +660,6 @@ Friend Class cEval
 #Region "Numeric entry"
 
     Private Function SzamBe() As Double
-        Dim dTemp As Double = 0.0
         Dim sTemp As String = ""
         ' Digits and dots are gathered together, and Val reads only up to the first character it
         ' cannot use, so "1.2.3" yields 1.2.
@@ -683,8 +681,7 @@ Friend Class cEval
                 Leptet()
             Loop
         End If
-        dTemp = Val(sTemp)
-        Return dTemp
+        Return Val(sTemp)
     End Function
 
     ''' <summary>
@@ -812,7 +809,7 @@ Friend Class cEval
     End Property
 #End Region
 
-#Region "Inspection fuctions"
+#Region "Inspection functions"
     Public Property Result() As Double?
         Get
             Return dResult
