@@ -1,5 +1,5 @@
-''' <summary>One test a job, through the plug-in as the host starts it.</summary>
-Public Class JobTests
+''' <summary>What the plug-in does, one test each, through the plug-in as the host starts it.</summary>
+Public Class PluginTests
 
     <Fact>
     Public Sub LoadsInTheHost()
